@@ -5,17 +5,6 @@ Imports System.IO
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Auto marshals strings as Unicode on Windows NT, so this copy can read paths that the ANSI
-    ''' round trip below turns into "?".
-    ''' </summary>
-    Private Declare Auto Function CopyFileEx Lib "kernel32.dll" Alias _
-    "CopyFileEx" (ByVal lpExistingFileName As String, _
-    ByVal lpNewFileName As String, _
-    ByVal lpProgressRoutine As CopyProgressRoutine, _
-    ByVal lpData As Integer, _
-    ByVal lpBool As Integer, _
-    ByVal dwCopyFlags As Integer) As Integer
 
     Private Sub NeroAACBitrateBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeroAACBitrateBox.SelectedIndexChanged
         If NeroAACBitrateMode.SelectedIndex = 0 Then

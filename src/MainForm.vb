@@ -131,16 +131,6 @@ Partial Public Class MainForm
     '********************************************
     'ファイルコピープログレスバー用
     '********************************************
-    Private Delegate Function CopyProgressRoutine( _
-    ByVal TotalFileSize As Long, _
-    ByVal TotalBytesTransferred As Long, _
-    ByVal StreamSize As Long, _
-    ByVal StreamBytesTransferred As Long, _
-    ByVal dwStreamNumber As Long, _
-    ByVal dwCallbackReason As Long, _
-    ByVal hSourceFile As Integer, _
-    ByVal hDestinationFile As Integer, _
-    ByVal lpData As Integer) As Integer
     ''' <summary>
     ''' Flag for CopyFileEx that records copy progress, so an interrupted copy can be restarted from
     ''' where it stopped rather than from the beginning.
@@ -168,21 +158,6 @@ Partial Public Class MainForm
     Private Declare Function ResumeThread Lib "kernel32" ( _
         ByVal hThread As Integer) As _
         Integer
-#Region "CopyFileEx"
-    ''' <summary>
-    ''' Declared Auto, so strings marshal as Unicode and the wide CopyFileExW entry point is used on
-    ''' NT-based Windows. The call returns nonzero on success and zero on failure or cancel. It runs
-    ''' the progress routine on the calling thread, so a copy started from a form event blocks the
-    ''' UI until the copy ends.
-    ''' </summary>
-    Private Declare Auto Function CopyFileEx Lib "kernel32.dll" _
-    (ByVal lpExistingFileName As String, _
-    ByVal lpNewFileName As String, _
-    ByVal lpProgressRoutine As CopyProgressRoutine, _
-    ByVal lpData As Integer, _
-    ByVal lpBool As Integer, _
-    ByVal dwCopyFlags As Integer) As Integer
-#End Region
     ''' <summary>
     ''' Both start False. A cancel can reach CopyFileEx only through the progress routine's return
     ''' value, and that routine runs only between copied chunks, so a cancel request takes effect no

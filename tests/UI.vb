@@ -1,0 +1,81 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Every form of the tests lives on one STA thread, as the program's own forms live on its one UI
+''' thread; the default instance MainForm belongs to that thread.
+''' </summary>
+Friend Module UI
+    Private ReadOnly Jobs As New BlockingCollection(Of Action)
+    Private Worker As Thread
+
+    Sub Run(ByVal Job As Action)
+        If Worker Is Nothing Then
+            Worker = New Thread(Sub()
+                                    For Each Waiting As Action In Jobs.GetConsumingEnumerable()
+                                        Waiting()
+                                    Next
+                                End Sub)
+            Worker.SetApartmentState(ApartmentState.STA)
+            Worker.IsBackground = True
+            Worker.Start()
+        End If
+        Dim Failure As Exception = Nothing
+        Dim Done As New ManualResetEvent(False)
+        Jobs.Add(Sub()
+                     Try
+                         Job()
+                     Catch ex As Exception
+                         Failure = ex
+                     End Try
+                     Done.Set()
+                 End Sub)
+        Done.WaitOne()
+        If Failure IsNot Nothing Then Throw New Exception(Failure.ToString())
+    End Sub
+
+    ''' <summary>
+    ''' Opens the window the way My.MyApplication.OnCreateMainForm does: the default instance,
+    ''' after the saved settings are set back to their defaults.
+    ''' </summary>
+    Function OpenMainForm() As DalreTix.MainForm
+        DalreTix.My.MySettings.Default.Reset()
+        Dim Form As DalreTix.MainForm = DalreTix.My.MyProject.Forms.MainForm
+        Form.Show()
+        Application.DoEvents()
+        Return Form
+    End Function
+
+    ''' <summary>
+    ''' Runs Job and closes every message box it shows (MsgBox is modal); hands back their texts.
+    ''' </summary>
+    Function ClosingMessageBoxes(ByVal Job As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Open As Form In Application.OpenForms
+                                        If Not TypeOf Open Is DalreTix.MainForm AndAlso Open.Visible Then
+                                            Texts.Add(MessageText(Open))
+                                            Open.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        Closer.Start()
+        Try
+            Job()
+        Finally
+            Closer.Stop()
+        End Try
+        Return Texts
+    End Function
+
+    ' Mono's message box form keeps its text in a private field.
+    Private Function MessageText(ByVal Box As Form) As String
+        Dim Field = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If Field Is Nothing Then Return Box.Text
+        Return CStr(Field.GetValue(Box))
+    End Function
+End Module
