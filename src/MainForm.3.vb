@@ -42,8 +42,8 @@ Partial Public Class MainForm
             Dim filename As String
             Dim basename As String
             For i = 0 To UBound(o)
-                ' Everything after the last backslash is the file name.
-                filename = Mid(o(i), InStrRev(o(i), "\") + 1)
+                ' Everything after the last path separator is the file name.
+                filename = Mid(o(i), InStrRev(o(i), IO.Path.DirectorySeparatorChar) + 1)
                 ' Only the last extension is removed, so "clip.part.mp4" gives "clip.part".
                 basename = Strings.Left(filename, InStrRev(filename, ".") - 1)
                 FileListView.Items.Add(filename)

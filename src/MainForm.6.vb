@@ -237,9 +237,9 @@ Partial Public Class MainForm
             ' The check compares the last four characters, ignoring case, so "EN.XML" matches as
             ' well as "en.xml".
             If Microsoft.VisualBasic.LCase(Microsoft.VisualBasic.Right(ProgFile.FullName, 4)) = ".xml" Then
-                ' Only the part after the last "\" is stored, with the extension kept. For
+                ' Only the part after the last path separator is stored, with the extension kept. For
                 ' example, "C:\App\language\English.xml" is listed as "English.xml".
-                LanguageCombo.Items.Add(Microsoft.VisualBasic.Mid(ProgFile.FullName, (InStrRev(ProgFile.FullName, "\") + 1)))
+                LanguageCombo.Items.Add(Microsoft.VisualBasic.Mid(ProgFile.FullName, (InStrRev(ProgFile.FullName, IO.Path.DirectorySeparatorChar) + 1)))
                 ' The combo is enabled only once at least one .xml file is found, and it is never
                 ' disabled here.
                 LanguageCombo.Enabled = True

@@ -57,11 +57,11 @@ Partial Public Class MainForm
             LCase(Microsoft.VisualBasic.Right(DFiles(tfiles), 4)) = ".ram" Or _
             LCase(Microsoft.VisualBasic.Right(DFiles(tfiles), 4)) = ".wav" Or _
             LCase(Microsoft.VisualBasic.Right(DFiles(tfiles), 4)) = ".wma" Then
-                ' InStrRev returns 0 when there is no backslash, so Mid starts at 1 and keeps the
+                ' InStrRev returns 0 when there is no path separator, so Mid starts at 1 and keeps the
                 ' whole string. "C:\Media\clip.mp4" becomes "clip.mp4".
-                Dim DFile As String = Microsoft.VisualBasic.Mid(DFiles(tfiles), InStrRev(DFiles(tfiles), "\") + 1)
+                Dim DFile As String = Microsoft.VisualBasic.Mid(DFiles(tfiles), InStrRev(DFiles(tfiles), IO.Path.DirectorySeparatorChar) + 1)
                 ' Left up to the last dot turns "clip.mp4" into "clip" and "my.song.mp3" into
-                ' "my.song". The extension test above guarantees a dot after the last backslash,
+                ' "my.song". The extension test above guarantees a dot after the last path separator,
                 ' so the length is never negative. A name that is only an extension, such as
                 ' ".mp3", yields an empty string.
                 Dim DFNONE As String = Microsoft.VisualBasic.Left(DFile, InStrRev(DFile, ".") - 1)

@@ -40,12 +40,46 @@ Friend Module UI
     ''' Opens the window the way My.MyApplication.OnCreateMainForm does: the default instance,
     ''' after the saved settings are set back to their defaults.
     ''' </summary>
-    Function OpenMainForm() As DalreTix.MainForm
-        DalreTix.My.MySettings.Default.Reset()
+    Function OpenMainForm(Optional ByVal ResetSettings As Boolean = True) As DalreTix.MainForm
+        If ResetSettings Then DefaultSettings()
         Dim Form As DalreTix.MainForm = DalreTix.My.MyProject.Forms.MainForm
         Form.Show()
         Application.DoEvents()
         Return Form
+    End Function
+
+    ' Every saved setting back to its default value (Mono's Settings.Reset() keeps the saved ones).
+    Sub DefaultSettings()
+        Dim Settings = DalreTix.My.MySettings.Default
+        For Each Setting As Configuration.SettingsProperty In Settings.Properties
+            Settings(Setting.Name) = Convert.ChangeType(Setting.DefaultValue, Setting.PropertyType, Globalization.CultureInfo.InvariantCulture)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs Test on the UI thread with the program's window open, and closes the window after.
+    ''' </summary>
+    Sub WithMainForm(ByVal Test As Action(Of DalreTix.MainForm))
+        Run(Sub()
+                Dim Form = OpenMainForm()
+                Try
+                    Test(Form)
+                Finally
+                    Form.Close()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Lets the form's timers and events run until Condition holds, for at most Seconds.
+    ''' </summary>
+    Function WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Integer = 10) As Boolean
+        Dim Until As Date = Now.AddSeconds(Seconds)
+        Do Until Condition() OrElse Now > Until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return Condition()
     End Function
 
     ''' <summary>

@@ -1,0 +1,56 @@
+Imports System.Reflection
+
+Public Class FileListTests
+
+    Private Shared Sub Drop(ByVal Form As DalreTix.MainForm, ByVal ParamArray Paths() As String)
+        Dim Args As New DragEventArgs(New DataObject(DataFormats.FileDrop, Paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form.FileListView, New Object() {Args})
+    End Sub
+
+    Private Shared Function Rows(ByVal Form As DalreTix.MainForm) As String()
+        Return Form.FileListView.Items.Cast(Of ListViewItem).Select(
+            Function(Item) String.Join("|", Item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(S) S.Text))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub DroppedFilesWithListedExtensionsAreListedThenRemoved()
+        UI.WithMainForm(Sub(Form)
+                            Drop(Form, "/tmp/in/song.mp3", "/tmp/in/notes.txt", "/tmp/in/clip.part.MKV", "/tmp/in/talk.wav")
+                            Assert.Equal(New String() {"song.mp3|/tmp/in/song.mp3|song", "clip.part.MKV|/tmp/in/clip.part.MKV|clip.part",
+                                                       "talk.wav|/tmp/in/talk.wav|talk"}, Rows(Form))
+                            Form.FileListView.Items(0).Selected = True
+                            Form.FileListView.Items(2).Selected = True
+                            Form.RemoveMenuItem.PerformClick()
+                            Assert.Equal(New String() {"clip.part.MKV|/tmp/in/clip.part.MKV|clip.part"}, Rows(Form))
+                            Drop(Form, "/tmp/in/song.mp3")
+                            Form.RemoveAllBTN.PerformClick()
+                            Assert.Empty(Rows(Form))
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddOpensTheMultiSelectDialogAndACancelAddsNothing()
+        UI.WithMainForm(Sub(Form)
+                            Dim Shown = UI.ClosingMessageBoxes(Sub() Form.AddMenuItem.PerformClick())
+                            Assert.Single(Shown)
+                            Assert.True(Form.OpenFileDialog1.Multiselect)
+                            Dim Filter = Form.OpenFileDialog1.Filter.Split("|"c)
+                            Assert.Equal(8, Filter.Length)
+                            Assert.Equal(New String() {"Supported files", "Video files", "Audio files", "All files"},
+                                         New String() {Filter(0), Filter(2), Filter(4), Filter(6)})
+                            Assert.Empty(Rows(Form))
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACancelledToolDialogKeepsThePath()
+        UI.WithMainForm(Sub(Form)
+                            Form.TabControl.SelectedTab = Form.TabPage3
+                            Dim Before = Form.ffmpegTextBox.Text
+                            Assert.Single(UI.ClosingMessageBoxes(Sub() Form.offmpegBTN.PerformClick()))
+                            Assert.Equal("ffmpeg File|*.exe", Form.OpenComponentDialog1.Filter)
+                            Assert.Equal(Before, Form.ffmpegTextBox.Text)
+                        End Sub)
+    End Sub
+
+End Class
