@@ -403,7 +403,7 @@ static int nice_for(int flags)
 }
 
 /* Between fork and exec: async-signal-safe calls only. Never returns. */
-static void child(const char *path, char **argv, const char *dir, const int *stdh,
+static void child(const char *path, char **argv, char **envp, const char *dir, const int *stdh,
                   int nice_value, int errfd, long maxfd)
 {
     struct sigaction sa, old;
@@ -444,7 +444,7 @@ static void child(const char *path, char **argv, const char *dir, const int *std
         setpriority(PRIO_PROCESS, 0, nice_value); /* no privilege for < 0: keep inherited */
     sigemptyset(&none);
     sigprocmask(SIG_SETMASK, &none, NULL);
-    execve(path, argv, environ);
+    execve(path, argv, envp);
 fail:
     err = errno;
     while (write(errfd, &err, sizeof err) < 0 && errno == EINTR)
@@ -456,8 +456,8 @@ int CreateProcessA(const char *appName, char *cmdLine, int32_t *procAttr, int32_
                    int32_t inherit, int32_t flags, int32_t *env, const char *curDir,
                    STARTUPINFO *si, PROCESS_INFORMATION *pi)
 {
-    char *line = NULL, *app = NULL, *path = NULL, *dir = NULL, **argv = NULL;
-    int slot = -1, errpipe[2] = {-1, -1}, stdh[3], cerr = 0, ok = 0, bad = 1;
+    char *line = NULL, *app = NULL, *path = NULL, *dir = NULL, **argv = NULL, **envp = NULL;
+    int slot = -1, errpipe[2] = {-1, -1}, stdh[3], cerr = 0, ok = 0, bad = 1, i, n;
     long maxfd = sysconf(_SC_OPEN_MAX);
     sigset_t all, old;
     ssize_t r;
@@ -465,7 +465,8 @@ int CreateProcessA(const char *appName, char *cmdLine, int32_t *procAttr, int32_
     (void)procAttr;
     (void)threadAttr;
     (void)inherit;
-    (void)env; /* the child inherits this environment */
+    (void)env; /* the child inherits this environment, but for TERM: a Windows console has
+                  none, and without it the tools write no terminal control codes to the log */
 
     line = dup_mapped(cmdLine ? cmdLine : "");
     app = appName ? dup_mapped(appName) : NULL;
@@ -488,6 +489,13 @@ int CreateProcessA(const char *appName, char *cmdLine, int32_t *procAttr, int32_
     }
     if (maxfd < 0 || maxfd > 65536)
         maxfd = 65536;
+    for (n = 0; environ[n]; n++)
+        ;
+    if (!(envp = calloc((size_t)n + 1, sizeof *envp)))
+        goto out;
+    for (i = n = 0; environ[i]; i++)
+        if (strncmp(environ[i], "TERM=", 5) != 0)
+            envp[n++] = environ[i];
 
     pthread_mutex_lock(&lock);
     slot = alloc_slot();
@@ -504,7 +512,7 @@ int CreateProcessA(const char *appName, char *cmdLine, int32_t *procAttr, int32_
     pthread_sigmask(SIG_BLOCK, &all, &old);
     pid = fork();
     if (pid == 0)
-        child(path, argv, dir, (si && (si->dwFlags & STARTF_USESTDHANDLES)) ? stdh : NULL,
+        child(path, argv, envp, dir, (si && (si->dwFlags & STARTF_USESTDHANDLES)) ? stdh : NULL,
               nice_for(flags), errpipe[1], maxfd);
     pthread_sigmask(SIG_SETMASK, &old, NULL);
     close(errpipe[1]);
@@ -541,6 +549,7 @@ out:
     free(dir);
     free(path);
     free(argv);
+    free(envp);
     if (cerr)
         errno = cerr;
     return ok;

@@ -53,14 +53,13 @@ Public Class EncodingTests
                             Dim Out = Media.OutputFolder()
                             Form.outputfolder.Text = Out
                             Drop(Form, Media.Wav("long.wav", 600), Media.Wav("two.wav", 1))
-                            Dim Started As Date = Now
                             Dim Shown = Encode(Form, Sub()
                                                          If Form.EncStop.Visible AndAlso Media.ProcessState("lame.exe") IsNot Nothing Then Form.EncStop.PerformClick()
                                                      End Sub)
                             Assert.Equal(New String() {"Encoding stopped."}, Shown)
                             Assert.Null(Media.ProcessState("lame.exe"))
                             Assert.Empty(Directory.GetFiles(Out))
-                            Assert.Empty(Media.WorkFiles())
+                            Assert.Empty(Media.WorkFiles(True))
                             Assert.False(Form.EncStop.Visible)
                         End Sub)
     End Sub
@@ -180,6 +179,7 @@ Public Class EncodingTests
                             Assert.Equal(New String() {"Encoding is running. Stop it before closing the window.", "Encoding stopped."}, Shown)
                             Assert.False(Form.IsDisposed)
                             Assert.True(Form.Visible)
+                            Assert.Empty(Media.WorkFiles(True))
                         End Sub)
     End Sub
 
@@ -199,6 +199,7 @@ Public Class EncodingTests
                                          End Sub)
                             Form.CPUPriorityList.SelectedIndex = 2
                             Assert.Equal("10", Lame(1))
+                            Assert.Empty(Media.WorkFiles(True))
                         End Sub)
     End Sub
 

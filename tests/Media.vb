@@ -39,18 +39,23 @@ Friend Module Media
         Return Out
     End Function
 
-    ' The files the encoders leave in the work folder.
-    Function WorkFiles() As String()
-        Return Directory.GetFiles(Path.Combine(Environ("temp"), "DalreTix"))
+    ' The files the encoders leave in the work folder; a stopped tool's output is deleted.
+    Function WorkFiles(Optional ByVal DeleteOutput As Boolean = False) As String()
+        Dim Files = Directory.GetFiles(Path.Combine(Environ("temp"), "DalreTix"))
+        If Not DeleteOutput Then Return Files
+        Dim Output = Files.Where(Function(Name) Not Name.EndsWith(".wav") AndAlso Not Name.EndsWith(".audio")).ToArray()
+        Array.ForEach(Output, AddressOf IO.File.Delete)
+        Return Files.Except(Output).ToArray()
     End Function
 
-    ' The running program of that name (as /proc/PID/comm has it): its state letter, nice value
-    ' and CPU time in ticks.
+    ' The program of that name (as /proc/PID/comm has it) that this process started and has not
+    ' yet waited for: its state letter, nice value and CPU time in ticks.
     Function ProcessState(ByVal Name As String) As String()
+        Dim Own = Process.GetCurrentProcess().Id.ToString()
         For Each Entry In Directory.GetDirectories("/proc")
             Try
-                If IO.File.ReadAllText(Entry & "/comm").Trim() = Name Then
-                    Dim Fields = IO.File.ReadAllText(Entry & "/stat").Split(")"c).Last().Trim().Split(" "c)
+                Dim Fields = IO.File.ReadAllText(Entry & "/stat").Split(")"c).Last().Trim().Split(" "c)
+                If Fields(1) = Own AndAlso Fields(0) <> "Z" AndAlso IO.File.ReadAllText(Entry & "/comm").Trim() = Name Then
                     Return New String() {Fields(0), Fields(16), Fields(11)}
                 End If
             Catch ex As IOException
