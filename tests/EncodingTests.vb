@@ -2,11 +2,6 @@ Imports System.IO
 
 Public Class EncodingTests
 
-    Private Shared Sub Drop(ByVal Form As DalreTix.MainForm, ByVal ParamArray Paths() As String)
-        Dim Args As New DragEventArgs(New DataObject(DataFormats.FileDrop, Paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.FileListView, New Object() {Args})
-    End Sub
-
     ' Starts the list with FirstEncStrBtn; While, if given, runs on every tick of a timer while the
     ' list is encoded. Hands back the message boxes shown.
     Private Shared Function Encode(ByVal Form As DalreTix.MainForm, Optional ByVal [While] As Action = Nothing) As List(Of String)
@@ -30,7 +25,7 @@ Public Class EncodingTests
         UI.WithMainForm(Sub(Form)
                             Dim Out = Media.OutputFolder("one." & Extension)
                             Form.outputfolder.Text = Out
-                            Drop(Form, Media.Wav("one.wav", 2), Media.Wav("two.wav", 1))
+                            UI.Drop(Form, Media.Wav("one.wav", 2), Media.Wav("two.wav", 1))
                             Form.CodecTabControl.SelectedIndex = Tab
                             Dim Normalizers = {Form.LAMEMP3NormalizerCheckBox, Form.NeroAACNormalizerCheckBox, Form.VorbisNormalizerCheckBox,
                                                Form.FFmpegAC3NormalizerCheckBox, Form.FFmpegMP2NormalizerCheckBox}
@@ -52,7 +47,7 @@ Public Class EncodingTests
         UI.WithMainForm(Sub(Form)
                             Dim Out = Media.OutputFolder()
                             Form.outputfolder.Text = Out
-                            Drop(Form, Media.Wav("long.wav", 600), Media.Wav("two.wav", 1))
+                            UI.Drop(Form, Media.Wav("long.wav", 600), Media.Wav("two.wav", 1))
                             Dim Shown = Encode(Form, Sub()
                                                          If Form.EncStop.Visible AndAlso Media.ProcessState("lame.exe") IsNot Nothing Then Form.EncStop.PerformClick()
                                                      End Sub)
@@ -69,7 +64,7 @@ Public Class EncodingTests
         UI.WithMainForm(Sub(Form)
                             Dim Out = Media.OutputFolder()
                             Form.outputfolder.Text = Out
-                            Drop(Form, Media.Wav("long.wav", 600))
+                            UI.Drop(Form, Media.Wav("long.wav", 600))
                             Dim Suspended As String() = Nothing, Later As String() = Nothing, SuspendedAt As Date
                             Dim Shown = Encode(Form, Sub()
                                                          Dim Lame = Media.ProcessState("lame.exe")
@@ -101,7 +96,7 @@ Public Class EncodingTests
                             Form.outputfolder.Text = Out
                             Dim Source = Path.Combine(Path.GetDirectoryName(Media.Wav("two.wav", 1)), "what?.wav")
                             File.Copy(Media.Wav("two.wav", 1), Source, True)
-                            Drop(Form, Source)
+                            UI.Drop(Form, Source)
                             ' Rename refuses a "?" in the new name, as Windows does, so the output is named without it.
                             Form.FileListView.Items(0).SubItems(2).Text = "what"
                             Form.CodecTabControl.SelectedIndex = 4
@@ -124,7 +119,7 @@ Public Class EncodingTests
                             Form.outputfolder.Text = Out
                             Dim Source = Path.Combine(Path.GetDirectoryName(Media.Wav("long.wav", 600)), "long?.wav")
                             If Not File.Exists(Source) Then File.Copy(Media.Wav("long.wav", 600), Source)
-                            Drop(Form, Source)
+                            UI.Drop(Form, Source)
                             Dim Shown = Encode(Form, Sub()
                                                          If Form.FileGB.Visible AndAlso Form.FilePB.Value > 0 Then Form.EncStop.PerformClick()
                                                      End Sub)
@@ -138,7 +133,7 @@ Public Class EncodingTests
     <Fact>
     Public Sub TheChecksBeforeTheStartRefuseIt()
         UI.WithMainForm(Sub(Form)
-                            Drop(Form, Media.Wav("two.wav", 1))
+                            UI.Drop(Form, Media.Wav("two.wav", 1))
                             Assert.Equal(New String() {"Choose an output folder first."}, Encode(Form))
                             Form.outputfolder.Text = Path.Combine(Environ("temp"), "no such folder")
                             Assert.Equal(New String() {"The output folder does not exist."}, Encode(Form))
@@ -168,7 +163,7 @@ Public Class EncodingTests
     Public Sub ClosingWhileEncodingIsRefused()
         UI.WithMainForm(Sub(Form)
                             Form.outputfolder.Text = Media.OutputFolder()
-                            Drop(Form, Media.Wav("long.wav", 600))
+                            UI.Drop(Form, Media.Wav("long.wav", 600))
                             Dim Tried As Boolean
                             Dim Shown = Encode(Form, Sub()
                                                          If Tried Or Media.ProcessState("lame.exe") Is Nothing Then Exit Sub
@@ -191,7 +186,7 @@ Public Class EncodingTests
                             Dim Own = File.ReadAllText("/proc/" & Process.GetCurrentProcess().Id & "/stat").Split(")"c).Last().Trim().Split(" "c)
                             Assert.Equal("10", Own(16))
                             Form.outputfolder.Text = Media.OutputFolder()
-                            Drop(Form, Media.Wav("long.wav", 600))
+                            UI.Drop(Form, Media.Wav("long.wav", 600))
                             Dim Lame As String() = Nothing
                             Encode(Form, Sub()
                                              If Lame Is Nothing Then Lame = Media.ProcessState("lame.exe")

@@ -2,11 +2,6 @@ Imports System.Reflection
 
 Public Class FileListTests
 
-    Private Shared Sub Drop(ByVal Form As DalreTix.MainForm, ByVal ParamArray Paths() As String)
-        Dim Args As New DragEventArgs(New DataObject(DataFormats.FileDrop, Paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form.FileListView, New Object() {Args})
-    End Sub
-
     Private Shared Function Rows(ByVal Form As DalreTix.MainForm) As String()
         Return Form.FileListView.Items.Cast(Of ListViewItem).Select(
             Function(Item) String.Join("|", Item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(S) S.Text))).ToArray()
@@ -15,14 +10,14 @@ Public Class FileListTests
     <Fact>
     Public Sub DroppedFilesWithListedExtensionsAreListedThenRemoved()
         UI.WithMainForm(Sub(Form)
-                            Drop(Form, "/tmp/in/song.mp3", "/tmp/in/notes.txt", "/tmp/in/clip.part.MKV", "/tmp/in/talk.wav")
+                            UI.Drop(Form, "/tmp/in/song.mp3", "/tmp/in/notes.txt", "/tmp/in/clip.part.MKV", "/tmp/in/talk.wav")
                             Assert.Equal(New String() {"song.mp3|/tmp/in/song.mp3|song", "clip.part.MKV|/tmp/in/clip.part.MKV|clip.part",
                                                        "talk.wav|/tmp/in/talk.wav|talk"}, Rows(Form))
                             Form.FileListView.Items(0).Selected = True
                             Form.FileListView.Items(2).Selected = True
                             Form.RemoveMenuItem.PerformClick()
                             Assert.Equal(New String() {"clip.part.MKV|/tmp/in/clip.part.MKV|clip.part"}, Rows(Form))
-                            Drop(Form, "/tmp/in/song.mp3")
+                            UI.Drop(Form, "/tmp/in/song.mp3")
                             Form.RemoveAllBTN.PerformClick()
                             Assert.Empty(Rows(Form))
                         End Sub)

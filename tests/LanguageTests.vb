@@ -33,17 +33,10 @@ Public Class LanguageTests
 
     <Fact>
     Public Sub AnEmptySavedLanguageFallsBackToTheFirstEntry()
-        UI.Run(Sub()
-                   UI.DefaultSettings()
-                   DalreTix.My.MySettings.Default.LanguageCombo = ""
-                   Dim Form = UI.OpenMainForm(False)
-                   Try
-                       Assert.Equal(0, Form.LanguageCombo.SelectedIndex)
-                       Assert.Equal("Encoding finished.", Form.EncodingFinish.Text)
-                   Finally
-                       Form.Close()
-                   End Try
-               End Sub)
+        UI.WithMainForm(Sub(Form)
+                            Assert.Equal(0, Form.LanguageCombo.SelectedIndex)
+                            Assert.Equal("Encoding finished.", Form.EncodingFinish.Text)
+                        End Sub, Sub(Saved) Saved.LanguageCombo = "")
     End Sub
 
 End Class

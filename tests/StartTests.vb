@@ -22,23 +22,16 @@ Public Class StartTests
     ' before it widens the scroll bars.
     <Fact>
     Public Sub SavedValuesAtTheTopOfTheirRangesLoad()
-        UI.Run(Sub()
-                   UI.DefaultSettings()
-                   With DalreTix.My.MySettings.Default
-                       .NeroAACQScroll = 100 : .NeroAACQUpDown = 1
-                       .LAMEMP3QScroll = 900 : .LAMEMP3QUpDown = 9
-                       .VorbisQScroll = 1000 : .VorbisQUpDown = 10
-                       .NeroAACNormalizerUpDown = 100
-                   End With
-                   Dim Form = UI.OpenMainForm(False)
-                   Try
-                       Assert.Equal(100, Form.NeroAACQScroll.Value)
-                       Assert.Equal(9D, Form.LAMEMP3QUpDown.Value)
-                       Assert.Equal(1000, Form.VorbisQScroll.Value)
-                   Finally
-                       Form.Close()
-                   End Try
-               End Sub)
+        UI.WithMainForm(Sub(Form)
+                            Assert.Equal(100, Form.NeroAACQScroll.Value)
+                            Assert.Equal(9D, Form.LAMEMP3QUpDown.Value)
+                            Assert.Equal(1000, Form.VorbisQScroll.Value)
+                        End Sub, Sub(Saved)
+                                     Saved.NeroAACQScroll = 100 : Saved.NeroAACQUpDown = 1
+                                     Saved.LAMEMP3QScroll = 900 : Saved.LAMEMP3QUpDown = 9
+                                     Saved.VorbisQScroll = 1000 : Saved.VorbisQUpDown = 10
+                                     Saved.NeroAACNormalizerUpDown = 100
+                                 End Sub)
     End Sub
 
     <Fact>

@@ -58,16 +58,25 @@ Friend Module UI
 
     ''' <summary>
     ''' Runs Test on the UI thread with the program's window open, and closes the window after.
+    ''' Saved, if given, changes the default settings before the window opens.
     ''' </summary>
-    Sub WithMainForm(ByVal Test As Action(Of DalreTix.MainForm))
+    Sub WithMainForm(ByVal Test As Action(Of DalreTix.MainForm), Optional ByVal Saved As Action(Of DalreTix.My.MySettings) = Nothing)
         Run(Sub()
-                Dim Form = OpenMainForm()
+                DefaultSettings()
+                If Saved IsNot Nothing Then Saved(DalreTix.My.MySettings.Default)
+                Dim Form = OpenMainForm(False)
                 Try
                     Test(Form)
                 Finally
                     Form.Close()
                 End Try
             End Sub)
+    End Sub
+
+    ' Files dropped on the list, as a file manager drops them.
+    Sub Drop(ByVal Form As DalreTix.MainForm, ByVal ParamArray Paths() As String)
+        Dim Args As New DragEventArgs(New DataObject(DataFormats.FileDrop, Paths), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.FileListView, New Object() {Args})
     End Sub
 
     ''' <summary>
