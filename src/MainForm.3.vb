@@ -35,9 +35,10 @@ Partial Public Class MainForm
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.ShowDialog()
         Dim o As Object
-        o = OpenFileDialog1.FileNames
-        ' An empty FileName means no file was picked, so nothing is added.
+        ' An empty FileName means no file was picked, so nothing is added. FileNames is read only
+        ' then: under Mono it throws after a cancelled pick.
         If OpenFileDialog1.FileName <> "" Then
+            o = OpenFileDialog1.FileNames
             Dim i As Integer
             Dim filename As String
             Dim basename As String
