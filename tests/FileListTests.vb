@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class FileListTests
 
     Private Shared Function Rows(ByVal Form As DalreTix.MainForm) As String()
