@@ -19,7 +19,12 @@ Friend Class COMMANDFORM
 	''' <summary>
 	''' The length matches the 4096 passed to ReadFile, so a read cannot overrun the buffer.
 	''' </summary>
-	Private sBuffer As New VB6.FixedLengthString(4096) 'Buffer to store the output sent in the pipe from the child process (DOS app)
+	Private sBuffer(4095) As Byte 'Buffer to store the output sent in the pipe from the child process (DOS app)
+	''' <summary>
+	''' The output is text in the system code page. A character split by the end of one read is
+	''' kept here until the next read completes it.
+	''' </summary>
+	Private sDecoder As System.Text.Decoder = System.Text.Encoding.Default.GetDecoder()
 	Const STARTF_USESTDHANDLES As Integer = &H100
 	Const STARTF_USESHOWWINDOW As Integer = &H1S
 	Const SW_HIDE As Short = 0
@@ -147,7 +152,7 @@ Friend Class COMMANDFORM
 	End Structure
 	Private Declare Function CreatePipe Lib "kernel32" (ByRef phReadPipe As Integer, ByRef phWritePipe As Integer, ByRef lpPipeAttributes As SECURITY_ATTRIBUTES, ByVal nSize As Integer) As Integer
 	Private Declare Function SetNamedPipeHandleState Lib "kernel32" (ByVal hNamedPipe As Integer, ByRef lpMode As Integer, ByRef lpMaxCollectionCount As Integer, ByRef lpCollectDataTimeout As Integer) As Integer
-	Private Declare Function ReadFile Lib "kernel32" (ByVal hFile As Integer, ByVal lpBuffer As String, ByVal nNumberOfBytesToRead As Integer, ByRef lpNumberOfBytesRead As Integer, ByVal lpOverlapped As IntPtr) As Integer
+	Private Declare Function ReadFile Lib "kernel32" (ByVal hFile As Integer, ByVal lpBuffer() As Byte, ByVal nNumberOfBytesToRead As Integer, ByRef lpNumberOfBytesRead As Integer, ByVal lpOverlapped As IntPtr) As Integer
 	Private Declare Function WriteFile Lib "kernel32" (ByVal hFile As Integer, ByRef lpBuffer As IntPtr, ByVal nNumberOfBytesToWrite As Integer, ByRef lpNumberOfBytesWritten As Integer, ByVal lpOverlapped As IntPtr) As Integer
 	Private Declare Function CloseHandle Lib "kernel32" (ByVal hHandle As Integer) As Integer
 	Private Declare Function CreateProcess Lib "kernel32" Alias "CreateProcessA" (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpApplicationName As String, ByVal lpCommandLine As String, ByRef lpProcessAttributes As Integer, ByVal lpThreadAttributes As Integer, ByVal bInheritHandles As Integer, ByVal dwCreationFlags As Integer, ByRef lpEnvironment As Integer, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpCurrentDirectory As String, ByRef lpStartupInfo As STARTUPINFO, ByRef lpProcessInformation As PROCESS_INFORMATION) As Integer
@@ -302,37 +307,47 @@ Friend Class COMMANDFORM
 		Data = ""
 		' This reads at most 4096 bytes, the buffer's length, and lBytesRead is 0 when nothing was
 		' waiting.
-		lRetVal = ReadFile(hReadPipe, sBuffer.Value, 4096, lBytesRead, 0)
+		lRetVal = ReadFile(hReadPipe, sBuffer, 4096, lBytesRead, 0)
 		' A timeout of 0 only tests whether the process has ended, without waiting.
 		ReturnValue = WaitForSingleObject(CInt(MainForm.hProcess.Text), 0)
 		' 258 is WAIT_TIMEOUT, meaning the process is still running. Any other result ends polling
-		' after this last chunk is shown, so output still queued beyond these 4096 bytes is not
-		' read.
+		' once the pipe is read empty, so output still queued beyond these 4096 bytes is shown too.
 		If Not ReturnValue = 258 Then
-			' When lBytesRead is 0 this is empty and nothing is appended.
-			If Left(sBuffer.Value, lBytesRead) <> "" Then
+			' When lBytesRead is 0 nothing is appended.
+			Do While lBytesRead > 0
 				Dim Data1 As String
 				' Line feeds are dropped and every carriage return becomes CR+LF, so "50%" CR
 				' "60%" CR LF turns into two log lines. Bare CR progress updates therefore each
 				' get their own line.
-				Data1 = Replace(Left(sBuffer.Value, lBytesRead), vbLf, "")
+				Data1 = Replace(Received(), vbLf, "")
 				Data1 = Replace(Data1, vbCr, vbCrLf)
 				MainForm.INFORECEIVETEXT.AppendText(Data1)
-			End If
+				lRetVal = ReadFile(hReadPipe, sBuffer, 4096, lBytesRead, 0)
+			Loop
 			' Turning the timer off is what releases the wait loop in ExecuteCommand.
 			MainForm.InfoOuputTimer.Enabled = False
 			'状態出力タイマーを無効にし、ハンドルを閉じる
 			ReturnValue = CloseHandle(CInt(MainForm.hProcess.Text))
+			ReturnValue = CloseHandle(hReadPipe)
+			ReturnValue = CloseHandle(hReadPipeData)
+			ReturnValue = CloseHandle(hWritePipeData)
 		Else
-			If Left(sBuffer.Value, lBytesRead) <> "" Then
+			If lBytesRead > 0 Then
 				Dim Data2 As String
-				Data2 = Replace(Left(sBuffer.Value, lBytesRead), vbLf, "")
+				Data2 = Replace(Received(), vbLf, "")
 				Data2 = Replace(Data2, vbCr, vbCrLf)
 				MainForm.INFORECEIVETEXT.AppendText(Data2)
 			End If
 		End If
 		INFORECEIVE = Data
 
+	End Function
+
+	' The lBytesRead bytes just read, as text.
+	Private Function Received() As String
+		Dim Chars(sDecoder.GetCharCount(sBuffer, 0, lBytesRead) - 1) As Char
+		sDecoder.GetChars(sBuffer, 0, lBytesRead, Chars, 0)
+		Return New String(Chars)
 	End Function
 
 	Function WriteData(ByVal strData As String) As Integer

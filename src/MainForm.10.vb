@@ -13,7 +13,7 @@ Partial Public Class MainForm
         'Vorbis Bitrate/Quality Control
         If VorbisBitrateMode.SelectedIndex = 0 Then
             ' Always two decimals. Example: a value of 3 gives " --quality 3.00".
-            VorbisRSBitrateQ.Text = " --quality " & Format(VorbisQUpDown.Value, "0.00")
+            VorbisRSBitrateQ.Text = " --quality " & VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -131,9 +131,9 @@ Partial Public Class MainForm
         End If
     End Sub
     Private Sub VorbisEncodingStartBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorbisEncodingStartBTN.Click
-        ' With this, a failing step does not leave the method. Later steps still run, and so does
-        ' the temp-file deletion at the end.
-        On Error Resume Next
+        ' A failing step goes to EncError, which names the file and the error and leaves the later
+        ' steps out. The temp-file deletion at the end still runs.
+        On Error GoTo EncError
         ' A new instance is made for each run. The temp file names are fixed and shared by the
         ' Vorbis and AC3 paths, so only one encoding can run at a time.
         cm = New COMMANDFORM 'Set value for frm object
@@ -170,12 +170,14 @@ Partial Public Class MainForm
             Dim lpProgressRoutine As New CopyProgressRoutine(AddressOf CopyProgress)
             ' CopyCancel is converted once, at the time of the call: False gives 0, True gives -1.
             ' Changing CopyCancel after this line does not change the value already passed.
-            CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
             'Change File GroupBox Invisible
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
             CopyCancel = False
             CopyingNOW = False
+            ' A failed copy that no stop asked for leaves nothing to encode.
+            If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
             ' From here on, every command reads the temp copy instead of the original. Its path is
             ' plain ANSI, so it survives being put on the encoders' command lines.
             UnicodeFilename = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio" 'Set inputfile for tempfile
@@ -226,6 +228,8 @@ Partial Public Class MainForm
             End If
         End If
 
+Cleanup:
+        On Error Resume Next
         'Delete tempfile
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio") <> Nothing Then
             ' Only the copy and the WAV are removed here. The encoded temp file has already been
@@ -237,6 +241,10 @@ Partial Public Class MainForm
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav") <> Nothing Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav")
         End If
+        Exit Sub
+EncError:
+        MsgBox(inputfile.Text & vbCrLf & Err.Description, MsgBoxStyle.OkOnly)
+        Resume Cleanup
     End Sub
     Private Sub FFmpegAC3BitrateBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FFmpegAC3BitrateBox.SelectedIndexChanged
         'FFmpeg AC3 Bitrate Control
@@ -294,7 +302,7 @@ Partial Public Class MainForm
         FFmpegAC3NormalizerUpDown.Value = 100
     End Sub
     Private Sub FFmpegAC3EncodingStartBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FFmpegAC3EncodingStartBTN.Click
-        On Error Resume Next
+        On Error GoTo EncError
         cm = New COMMANDFORM 'Set value for frm object
         INFORECEIVETEXT.Text = ""
         EncFileName.Text = Mid$(inputfile.Text, InStrRev(inputfile.Text, "\") + 1)
@@ -319,12 +327,14 @@ Partial Public Class MainForm
             ResumeSuspendPN.Visible = False
             'Copy to unicode incompatible file.
             Dim lpProgressRoutine As New CopyProgressRoutine(AddressOf CopyProgress)
-            CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
             'Change File GroupBox Invisible
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
             CopyCancel = False
             CopyingNOW = False
+            ' A failed copy that no stop asked for leaves nothing to encode.
+            If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
             UnicodeFilename = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio" 'Set inputfile for tempfile
         Else
             UnicodeFilename = inputfile.Text 'Set inputfile for raw
@@ -364,6 +374,8 @@ Partial Public Class MainForm
             End If
         End If
 
+Cleanup:
+        On Error Resume Next
         'Delete tempfile
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio") <> Nothing Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio")
@@ -373,6 +385,10 @@ Partial Public Class MainForm
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav") <> Nothing Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav")
         End If
+        Exit Sub
+EncError:
+        MsgBox(inputfile.Text & vbCrLf & Err.Description, MsgBoxStyle.OkOnly)
+        Resume Cleanup
     End Sub
     Private Sub FFmpegMP2BitrateBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FFmpegMP2BitrateBox.SelectedIndexChanged
         'FFmpeg MP2 Bitrate Control

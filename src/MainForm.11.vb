@@ -32,9 +32,9 @@ Partial Public Class MainForm
     ByVal dwCopyFlags As Integer) As Integer
 
     Private Sub FFmpegMP2EncodingStartBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FFmpegMP2EncodingStartBTN.Click
-        ' Any failing step is skipped rather than aborting, so the temp-file cleanup at the end is
-        ' still reached.
-        On Error Resume Next
+        ' A failing step ends the chain at EncError, which names the file and the error. The
+        ' temp-file cleanup at the end is still reached.
+        On Error GoTo EncError
         Dim NormalizeCommand As String
         Dim FfmpegFinalCommand As String
         Dim IOFN As Object
@@ -69,11 +69,13 @@ Partial Public Class MainForm
             Dim proc As New CopyProgressRoutine(AddressOf CopyProgress)
             ' This copy is synchronous. The panel swap before and after it, and the reset of the
             ' copy flags, only take effect once the whole file is copied.
-            CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", proc, 0, CopyCancel, 0)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", proc, 0, CopyCancel, 0)
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
             CopyCancel = False
             CopyingNOW = False
+            ' A failed copy that no stop asked for leaves nothing to encode.
+            If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
             KokoKaraSita = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio"
             finalinputfile = KokoKaraSita
         Else
@@ -119,14 +121,20 @@ Partial Public Class MainForm
                 End If
             End If
         End If
+Cleanup:
+        On Error Resume Next
         ' The copied input and the intermediate WAV are removed whether or not the chain stopped
-        ' early.
+        ' early or failed.
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio") <> "" Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio")
         End If
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav") <> "" Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav")
         End If
+        Exit Sub
+EncError:
+        MsgBox(inputfile.Text & vbCrLf & Err.Description, MsgBoxStyle.OkOnly)
+        Resume Cleanup
     End Sub
 
     ''' <summary>

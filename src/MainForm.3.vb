@@ -8,11 +8,13 @@ Partial Public Class MainForm
                                   ByVal dwCallbackReason As Integer, ByVal hSourceFile As Integer, _
                                   ByVal hDestinationFile As Integer, ByVal lpData As Integer) As Integer
         ' The percentage is bytes done over total times 100, rounded. For example, 512 of 2048
-        ' bytes gives 25.
-        FilePB.Value = Convert.ToInt32((totalBytesTransferred / totalFileSize) * 100)
+        ' bytes gives 25. An empty file has no percentage to show.
+        If totalFileSize > 0 Then
+            FilePB.Value = Convert.ToInt32((totalBytesTransferred / totalFileSize) * 100)
 
-        ' The "#,###" format groups thousands, so 1234567 shows as "1,234,567".
-        FileL.Text = Format(totalBytesTransferred, "#,###") & " Bytes / " & Format(totalFileSize, "#,###") & " Bytes (" & Convert.ToInt32((totalBytesTransferred / totalFileSize) * 100) & "%)"
+            ' The "#,###" format groups thousands, so 1234567 shows as "1,234,567".
+            FileL.Text = Format(totalBytesTransferred, "#,###") & " Bytes / " & Format(totalFileSize, "#,###") & " Bytes (" & Convert.ToInt32((totalBytesTransferred / totalFileSize) * 100) & "%)"
+        End If
         ' DoEvents lets the form repaint and handle a click that sets CopyCancel while the copy
         ' runs.
         Application.DoEvents()
@@ -45,8 +47,9 @@ Partial Public Class MainForm
             For i = 0 To UBound(o)
                 ' Everything after the last path separator is the file name.
                 filename = Mid(o(i), InStrRev(o(i), IO.Path.DirectorySeparatorChar) + 1)
-                ' Only the last extension is removed, so "clip.part.mp4" gives "clip.part".
-                basename = Strings.Left(filename, InStrRev(filename, ".") - 1)
+                ' Only the last extension is removed, so "clip.part.mp4" gives "clip.part". A name
+                ' with no dot is kept whole.
+                If InStrRev(filename, ".") = 0 Then basename = filename Else basename = Strings.Left(filename, InStrRev(filename, ".") - 1)
                 FileListView.Items.Add(filename)
                 ' The subitems go in a fixed order: the full path first, then the base name.
                 FileListView.Items(FileListView.Items.Count - 1).SubItems.Add(o(i))
@@ -97,7 +100,7 @@ Partial Public Class MainForm
             HighestLabel.Enabled = False
         ElseIf NeroAACBitrateMode.SelectedIndex = 2 Then
             ' Two decimals always, so 0.45 becomes " -q 0.45".
-            NeroAACRSBitrateQ.Text = " -q " + Format(NeroAACQUpDown.Value, "0.00")
+            NeroAACRSBitrateQ.Text = " -q " + NeroAACQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel.Enabled = False
             NeroAACBitrateBox.Enabled = False
             QLabel.Enabled = True

@@ -300,7 +300,7 @@ Partial Public Class MainForm
             HighestLabel.Enabled = False
         ElseIf NeroAACBitrateMode.SelectedIndex = 2 Then
             ' Quality is always written with two decimals, so 0.5 becomes " -q 0.50".
-            NeroAACRSBitrateQ.Text = " -q " & Format(NeroAACQUpDown.Value, "0.00")
+            NeroAACRSBitrateQ.Text = " -q " & NeroAACQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel.Enabled = False
             NeroAACBitrateBox.Enabled = False
             QLabel.Enabled = True

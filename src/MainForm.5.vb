@@ -389,7 +389,7 @@ Partial Public Class MainForm
         Dim fcount As Integer
         ' Walks from the end toward the start, so removing an item does not shift the indexes
         ' still to be visited.
-        For fcount = FileListView.Items.Count To 0 Step -1
+        For fcount = FileListView.Items.Count - 1 To 0 Step -1
             If FileListView.Items(fcount).Selected = True Then
                 FileListView.Items(fcount).Remove()
             End If

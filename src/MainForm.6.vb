@@ -207,7 +207,7 @@ Partial Public Class MainForm
         ' The list is walked from the highest index down, so removing an item never shifts the
         ' indices still to be visited. On Error Resume Next lets the loop continue past any
         ' removal that fails.
-        For x = FileListView.Items.Count To 0 Step -1
+        For x = FileListView.Items.Count - 1 To 0 Step -1
             FileListView.Items.Item(x).Remove()
         Next
     End Sub

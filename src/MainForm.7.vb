@@ -334,9 +334,10 @@ Partial Public Class MainForm
 
 #Region "Start Encoding (After FirstEncStrBtn Click)"
     Private Sub NeroAACEncodingStartBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeroAACEncodingStartBTN.Click
-        ' Any runtime error is skipped and the next statement runs, so a failed copy or encoder
-        ' step never stops the sequence. The EncStopValue checks are the only early exits.
-        On Error Resume Next
+        ' A runtime error, such as a failed copy or no encoder output to move, goes to EncError,
+        ' which names the file and the error and ends the sequence at the cleanup. The
+        ' EncStopValue checks are the other early exits.
+        On Error GoTo EncError
         cm = New DalreTix.COMMANDFORM
         INFORECEIVETEXT.Text = ""
         ' The text after the last backslash is taken. With no backslash, InStrRev returns 0 and
@@ -367,11 +368,13 @@ Partial Public Class MainForm
             ' The copy target is a fixed name, so only one encoding can run at a time. CopyCancel
             ' is passed as the cancel flag and is reset afterwards so the next copy does not start
             ' cancelled.
-            CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", cpr, Nothing, CopyCancel, Nothing)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", cpr, Nothing, CopyCancel, Nothing)
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
             CopyCancel = False
             CopyingNOW = False
+            ' A failed copy that no stop asked for leaves nothing to encode.
+            If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
             toencode = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio"
         Else
             toencode = inputfile.Text
@@ -421,9 +424,10 @@ Partial Public Class MainForm
             Loop
             Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp." & NeroAACFilenameExtensionCombo.Text, outputfolder.Text & "\" & OutPutFileName.Text & " (" & sIndex & ")." & NeroAACFilenameExtensionCombo.Text)
         End If
-' Cleanup runs on both the finished and the stopped paths. Dir returns "" for a missing file, so
-' only files that exist are deleted.
+' Cleanup runs on the finished, the stopped and the failed paths. Dir returns "" for a missing
+' file, so only files that exist are deleted.
 Endcom:
+        On Error Resume Next
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio") = "" Then
         Else
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio")
@@ -432,6 +436,10 @@ Endcom:
         Else
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav")
         End If
+        Exit Sub
+EncError:
+        MsgBox(inputfile.Text & vbCrLf & Err.Description, MsgBoxStyle.OkOnly)
+        Resume Endcom
     End Sub
 #End Region
 
@@ -481,7 +489,7 @@ Endcom:
             HighestLabel.Enabled = False
         ElseIf NeroAACBitrateMode.SelectedIndex = 2 Then
             ' The quality is formatted with two decimals, so 0.5 becomes " -q 0.50".
-            NeroAACRSBitrateQ.Text = " -q " & Format(NeroAACQUpDown.Value, "0.00")
+            NeroAACRSBitrateQ.Text = " -q " & NeroAACQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel.Enabled = False
             NeroAACBitrateBox.Enabled = False
             QLabel.Enabled = True

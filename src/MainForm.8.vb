@@ -29,7 +29,7 @@ Partial Public Class MainForm
             Me.HighestLabel.Enabled = False
         ElseIf NeroAACBitrateMode.SelectedIndex = 2 Then
             ' Quality is written with two decimals, e.g. 0.5 becomes " -q 0.50".
-            Me.NeroAACRSBitrateQ.Text = " -q " & Format(NeroAACQUpDown.Value, "0.00")
+            Me.NeroAACRSBitrateQ.Text = " -q " & NeroAACQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel.Enabled = False
             Me.NeroAACBitrateBox.Enabled = False
             Me.QLabel.Enabled = True
@@ -63,7 +63,7 @@ Partial Public Class MainForm
             Me.LowestLabel.Enabled = False
             Me.HighestLabel.Enabled = False
         ElseIf NeroAACBitrateMode.SelectedIndex = 2 Then
-            Me.NeroAACRSBitrateQ.Text = " -q " & Format(NeroAACQUpDown.Value, "0.00")
+            Me.NeroAACRSBitrateQ.Text = " -q " & NeroAACQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel.Enabled = False
             Me.NeroAACBitrateBox.Enabled = False
             Me.QLabel.Enabled = True
@@ -101,7 +101,7 @@ Partial Public Class MainForm
             Me.HighestLabel2.Enabled = False
         ElseIf LAMEMP3BitrateMode.SelectedIndex = 2 Then
             ' Format gives two decimals, e.g. 5 becomes " -V 5.00".
-            Me.LAMEMP3RSBitrateQ.Text = " -V " & Format(LAMEMP3QUpDown.Value, "0.00")
+            Me.LAMEMP3RSBitrateQ.Text = " -V " & LAMEMP3QUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel2.Enabled = False
             Me.LAMEMP3BitrateBox.Enabled = False
             QLabel2.Enabled = True
@@ -132,7 +132,7 @@ Partial Public Class MainForm
             Me.LowestLabel2.Enabled = False
             Me.HighestLabel2.Enabled = False
         ElseIf LAMEMP3BitrateMode.SelectedIndex = 2 Then
-            Me.LAMEMP3RSBitrateQ.Text = " -V " & Format(LAMEMP3QUpDown.Value, "0.00")
+            Me.LAMEMP3RSBitrateQ.Text = " -V " & LAMEMP3QUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel2.Enabled = False
             Me.LAMEMP3BitrateBox.Enabled = False
             QLabel2.Enabled = True
@@ -163,7 +163,7 @@ Partial Public Class MainForm
             Me.LowestLabel2.Enabled = False
             Me.HighestLabel2.Enabled = False
         ElseIf LAMEMP3BitrateMode.SelectedIndex = 2 Then
-            Me.LAMEMP3RSBitrateQ.Text = " -V " & Format(LAMEMP3QUpDown.Value, "0.00")
+            Me.LAMEMP3RSBitrateQ.Text = " -V " & LAMEMP3QUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel2.Enabled = False
             Me.LAMEMP3BitrateBox.Enabled = False
             QLabel2.Enabled = True
@@ -200,7 +200,7 @@ Partial Public Class MainForm
             Me.LowestLabel2.Enabled = False
             Me.HighestLabel2.Enabled = False
         ElseIf LAMEMP3BitrateMode.SelectedIndex = 2 Then
-            Me.LAMEMP3RSBitrateQ.Text = " -V " & Format(LAMEMP3QUpDown.Value, "0.00")
+            Me.LAMEMP3RSBitrateQ.Text = " -V " & LAMEMP3QUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel2.Enabled = False
             Me.LAMEMP3BitrateBox.Enabled = False
             QLabel2.Enabled = True
@@ -235,7 +235,7 @@ Partial Public Class MainForm
             Me.LowestLabel2.Enabled = False
             Me.HighestLabel2.Enabled = False
         ElseIf LAMEMP3BitrateMode.SelectedIndex = 2 Then
-            Me.LAMEMP3RSBitrateQ.Text = " -V " & Format(LAMEMP3QUpDown.Value, "0.00")
+            Me.LAMEMP3RSBitrateQ.Text = " -V " & LAMEMP3QUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             Me.BitrateLabel2.Enabled = False
             Me.LAMEMP3BitrateBox.Enabled = False
             QLabel2.Enabled = True
@@ -296,9 +296,9 @@ Partial Public Class MainForm
         Dim COMMAND As String
         Dim numcommand As Object
         Dim COMMAND1 As String
-        ' With On Error Resume Next, a failed step does not halt the chain. Only EncStopValue
-        ' decides whether later steps run, and the temp cleanup at the end is always reached.
-        On Error Resume Next
+        ' A failed step ends the chain at EncError, which names the file and the error and goes
+        ' on to the temp cleanup at the end. EncStopValue decides whether later steps run.
+        On Error GoTo EncError
         cm = New COMMANDFORM
         INFORECEIVETEXT.Text = ""
         ' Keeps only the text after the last backslash. With no backslash, InStrRev returns 0 and
@@ -327,13 +327,15 @@ Partial Public Class MainForm
             Me.ResumeSuspendPN.Visible = False
             ' CopyFileEx blocks until the copy ends, and progress goes to CopyProgress. The flags
             ' around it are set only for the length of this call.
-            CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", AddressOf CopyProgress, _
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", AddressOf CopyProgress, _
                                0, CopyCancel, 0)
             Me.FileGB.Visible = False
             Me.ResumeSuspendPN.Visible = True
             ' Reset so the next run starts with no cancel request and no copy in progress.
             CopyCancel = False
             CopyingNOW = False
+            ' A failed copy that no stop asked for leaves nothing to encode.
+            If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
             COPYFILE = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio"
         Else
             COPYFILE = inputfile.Text
@@ -377,14 +379,22 @@ Partial Public Class MainForm
                 End If
             End If
         End If
-        ' The copied input and the decoded WAV are removed on every run, including stopped ones.
-        ' All runs share these fixed temp names, so only one encode can use them at a time.
+Cleanup:
+        On Error Resume Next
+        ' The copied input and the decoded WAV are removed on every run, including stopped and
+        ' failed ones. All runs share these fixed temp names, so only one encode can use them at a
+        ' time.
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio") <> "" Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio")
         End If
         If Dir(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav") <> "" Then
             My.Computer.FileSystem.DeleteFile(Environ("temp") & "\DalreTix\KAE_Audio_Temp.wav")
         End If
+        Exit Sub
+EncError:
+        ' For example, Rename finds no MP3 when the encoder failed, or no output folder.
+        MsgBox(inputfile.Text & vbCrLf & Err.Description, MsgBoxStyle.OkOnly)
+        Resume Cleanup
     End Sub
 
     Private Sub olameBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles olameBTN.Click

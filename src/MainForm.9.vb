@@ -98,7 +98,7 @@ Partial Public Class MainForm
         If VorbisBitrateMode.SelectedIndex = 0 Then
             ' "0.00" always gives two decimals, so 4.5 becomes "4.50". Format follows the current
             ' culture, so the decimal separator is the one set in the Windows regional settings.
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -153,7 +153,7 @@ Partial Public Class MainForm
         ' the block below repeats that work with the same result.
         VorbisQUpDown.Value = Val(VorbisQScroll.Value) / Val(100)
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -207,7 +207,7 @@ Partial Public Class MainForm
         ' VorbisQScroll_Scroll.
         VorbisQScroll.Value = Val(VorbisQUpDown.Value) * Val(100)
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " & Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " & VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -255,7 +255,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisBitrateBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisBitrateBox.SelectedIndexChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -302,7 +302,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisBitrateBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisBitrateBox.TextChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -349,7 +349,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisMinimumBitrateBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisMinimumBitrateBox.SelectedIndexChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -395,7 +395,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisMinimumBitrateBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisMinimumBitrateBox.TextChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True
@@ -441,7 +441,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisMaximumBitrateBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisMaximumBitrateBox.SelectedIndexChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            VorbisRSBitrateQ.Text = " --quality " + Format((VorbisQUpDown.Value), "0.00")
+            VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False
             QLabel3.Enabled = True

@@ -188,62 +188,9 @@ int SetNamedPipeHandleState(int32_t h, int32_t *lpMode, int32_t *maxCount, int32
     return 1;
 }
 
-/* Mono gives ReadFile's buffer back as a String decoded from UTF-8, always as many bytes as
- * the String had characters (a NUL does not end it), and throws on a bad or cut UTF-8
- * sequence. So ReadFile hands out whole UTF-8 characters only: one cut by the end of a
- * read waits (per pipe) for the next read, a byte that cannot be UTF-8 becomes '?', and
- * the rest of the buffer is filled with NULs. Windows console tools end their lines with
- * CR LF where Linux ones write LF, so a LF not after a CR is handed on as CR LF: a read
- * takes at most half the room, which leaves space for that. */
-#define CARRY_SLOTS 8
-static struct {
-    int fd, len;
-    unsigned char b[4];
-} carry[CARRY_SLOTS];
-
-/* Lock held. The carry slot of fd (or a free one when create), else -1. */
-static int carry_slot(int fd, int create)
-{
-    int i, free_i = -1;
-    for (i = 0; i < CARRY_SLOTS; i++) {
-        if (carry[i].len && carry[i].fd == fd)
-            return i;
-        if (!carry[i].len && free_i < 0)
-            free_i = i;
-    }
-    return create ? free_i : -1;
-}
-
-/* How many leading bytes of s are whole UTF-8 characters; bytes that cannot start one
- * become '?'. A character cut by the end is left out when hold is set. */
-static int utf8_whole(unsigned char *s, int len, int hold)
-{
-    int i = 0, k, need;
-    while (i < len) {
-        unsigned c = s[i];
-        if (c < 0x80) {
-            i++;
-            continue;
-        }
-        need = (c >= 0xC2 && c <= 0xDF) ? 1 : (c >= 0xE0 && c <= 0xEF) ? 2
-             : (c >= 0xF0 && c <= 0xF4) ? 3 : -1;
-        for (k = 1; k <= need && i + k < len; k++) {
-            unsigned d = s[i + k];
-            if ((d & 0xC0) != 0x80 ||
-                (k == 1 && ((c == 0xE0 && d < 0xA0) || (c == 0xED && d > 0x9F) ||
-                            (c == 0xF0 && d < 0x90) || (c == 0xF4 && d > 0x8F))))
-                break;
-        }
-        if (need > 0 && k > need)
-            i += need + 1;
-        else if (need > 0 && i + k == len && hold)
-            return i;
-        else
-            s[i++] = '?';
-    }
-    return len;
-}
-
+/* Windows console tools end their lines with CR LF where Linux ones write LF, so ReadFile
+ * hands on a LF not after a CR as CR LF: a read takes at most half the room, which leaves
+ * space for that. */
 /* Turns each LF of s[0..len) not after a CR into CR LF, in place; the new length. */
 static int crlf(char *s, int len)
 {
@@ -262,56 +209,27 @@ static int crlf(char *s, int len)
 int ReadFile(int32_t h, char *buffer, int32_t n, int32_t *nread, void *overlapped)
 {
     ssize_t r;
-    int have = 0, out, slot, end;
     (void)overlapped;
     if (nread)
         *nread = 0;
     if (h < 3 || h >= HANDLE_BASE || !buffer || n < 0)
         return 0;
-    pthread_mutex_lock(&lock);
-    slot = n >= 4 ? carry_slot(h, 1) : -1;
-    if (slot >= 0 && carry[slot].len) {
-        have = carry[slot].len;
-        memcpy(buffer, carry[slot].b, (size_t)have);
-        carry[slot].len = 0;
-    }
-    pthread_mutex_unlock(&lock);
-    do { /* a blocking read returns only once a whole character is there */
-        do
-            r = read(h, buffer + have, (size_t)(n - have) / 2);
-        while (r < 0 && errno == EINTR);
-        if (r > 0)
-            have += (int)r;
-        end = r == 0 || (r < 0 && errno != EAGAIN && errno != EWOULDBLOCK);
-        out = utf8_whole((unsigned char *)buffer, have, slot >= 0 && !end);
-    } while (out == 0 && r > 0);
-    if (have > out) {
-        pthread_mutex_lock(&lock);
-        carry[slot].fd = h;
-        carry[slot].len = have - out;
-        memcpy(carry[slot].b, buffer + out, (size_t)(have - out));
-        pthread_mutex_unlock(&lock);
-    }
-    out = crlf(buffer, out);
-    memset(buffer + out, 0, (size_t)(n - out)); /* r < n: the data ends at a NUL */
+    do
+        r = read(h, buffer, (size_t)n / 2);
+    while (r < 0 && errno == EINTR);
+    if (r <= 0)
+        return 0;
+    r = crlf(buffer, (int)r);
     if (nread)
-        *nread = out;
-    return out > 0;
+        *nread = (int32_t)r;
+    return 1;
 }
 
 int CloseHandle(int32_t h)
 {
     struct proc *p;
-    int i;
-    if (h < HANDLE_BASE) {
-        if (h < 3 || close(h) != 0)
-            return 0;
-        pthread_mutex_lock(&lock);
-        if ((i = carry_slot(h, 0)) >= 0)
-            carry[i].len = 0;
-        pthread_mutex_unlock(&lock);
-        return 1;
-    }
+    if (h < HANDLE_BASE)
+        return h >= 3 && close(h) == 0;
     pthread_mutex_lock(&lock);
     p = lookup(h, -1);
     if (p) {

@@ -42,6 +42,50 @@ Public Class EncodingTests
                         End Sub)
     End Sub
 
+    ' A file the tools can't read and a "?"-named one that is gone by the start: each is reported
+    ' with its error, and the rest of the list is still encoded.
+    <Theory>
+    <InlineData(0, "mp3")>
+    <InlineData(1, "m4a")>
+    <InlineData(2, "ogg")>
+    <InlineData(3, "ac3")>
+    <InlineData(4, "mp2")>
+    Public Sub AFailedFileIsReportedAndTheRestEncoded(ByVal Tab As Integer, ByVal Extension As String)
+        UI.WithMainForm(Sub(Form)
+                            Dim Out = Media.OutputFolder()
+                            Form.outputfolder.Text = Out
+                            Dim Folder = Path.GetDirectoryName(Media.Wav("two.wav", 1))
+                            File.WriteAllText(Path.Combine(Folder, "bad.mp3"), "no sound")
+                            UI.Drop(Form, Path.Combine(Folder, "bad.mp3"), Path.Combine(Folder, "gone?.wav"), Media.Wav("two.wav", 1))
+                            Form.CodecTabControl.SelectedIndex = Tab
+                            Dim Shown = Encode(Form)
+                            Assert.Equal(3, Shown.Count)
+                            Assert.StartsWith(Path.Combine(Folder, "bad.mp3") & vbCrLf, Shown(0))
+                            Assert.Equal(Path.Combine(Folder, "gone?.wav") & vbCrLf & "Path/File access error.", Shown(1))
+                            Assert.Equal("Encoding finished.", Shown(2))
+                            Assert.Equal(New String() {Path.Combine(Out, "two." & Extension)}, Directory.GetFiles(Out))
+                            Assert.Empty(Media.WorkFiles())
+                        End Sub)
+    End Sub
+
+    ' ffmpeg names its input in its output, and writes all its output at once for a short file.
+    <Fact>
+    Public Sub TheLogShowsAllOfEachToolsOutputInItsCharacters()
+        UI.WithMainForm(Sub(Form)
+                            Form.outputfolder.Text = Media.OutputFolder()
+                            Dim Source = Path.Combine(Path.GetDirectoryName(Media.Wav("two.wav", 1)), "日本語 é.wav")
+                            File.Copy(Media.Wav("two.wav", 1), Source, True)
+                            UI.Drop(Form, Source)
+                            Form.CodecTabControl.SelectedIndex = 4
+                            Assert.Equal(New String() {"Encoding finished."}, Encode(Form))
+                            Dim Log = Form.INFORECEIVETEXT.Text
+                            Assert.Contains("from '" & Source & "'", Log)
+                            Assert.DoesNotContain(CStr(ChrW(0)), Log)
+                            ' Its closing summary, once for the WAV and once for the MP2.
+                            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Log, "muxing overhead").Count)
+                        End Sub)
+    End Sub
+
     <Fact>
     Public Sub StopEndsTheRunningToolAndSkipsTheRest()
         UI.WithMainForm(Sub(Form)

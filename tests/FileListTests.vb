@@ -1,3 +1,5 @@
+Imports System.IO
+
 Public Class FileListTests
 
     Private Shared Function Rows(ByVal Form As DalreTix.MainForm) As String()
@@ -21,8 +23,34 @@ Public Class FileListTests
                         End Sub)
     End Sub
 
+    ' Runs Job and picks File in the file dialog it opens: typed into the file name box, then Open.
+    Private Shared Sub Picking(ByVal File As String, ByVal Job As Action)
+        Dim Picker As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Picker.Tick, Sub()
+                                    Dim Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(Open) Not TypeOf Open Is DalreTix.MainForm AndAlso Open.Visible)
+                                    If Dialog Is Nothing Then Exit Sub
+                                    Picker.Stop()
+                                    Dim All As New List(Of Control)
+                                    Dim Walk As Action(Of Control) = Sub(Parent)
+                                                                         For Each Child As Control In Parent.Controls
+                                                                             All.Add(Child)
+                                                                             Walk(Child)
+                                                                         Next
+                                                                     End Sub
+                                    Walk(Dialog)
+                                    All.OfType(Of ComboBox).First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown).Text = File
+                                    All.OfType(Of Button).First(Function(Button) Button.Text = "Open").PerformClick()
+                                End Sub
+        Picker.Start()
+        Try
+            Job()
+        Finally
+            Picker.Stop()
+        End Try
+    End Sub
+
     <Fact>
-    Public Sub AddOpensTheMultiSelectDialogAndACancelAddsNothing()
+    Public Sub AddListsThePickedFilesAndACancelAddsNothing()
         UI.WithMainForm(Sub(Form)
                             Dim Shown = UI.ClosingMessageBoxes(Sub() Form.AddMenuItem.PerformClick())
                             Assert.Single(Shown)
@@ -32,6 +60,11 @@ Public Class FileListTests
                             Assert.Equal(New String() {"Supported files", "Video files", "Audio files", "All files"},
                                          New String() {Filter(0), Filter(2), Filter(4), Filter(6)})
                             Assert.Empty(Rows(Form))
+                            ' A name without a dot is its own name without extension.
+                            Dim NoDot = Path.Combine(Environ("temp"), "noext")
+                            File.WriteAllText(NoDot, "")
+                            Picking(NoDot, Sub() Form.AddBTN.PerformClick())
+                            Assert.Equal(New String() {"noext|" & NoDot & "|noext"}, Rows(Form))
                         End Sub)
     End Sub
 

@@ -86,6 +86,20 @@ Public Class OptionTests
                             Assert.Equal(" --quality 10.00", Form.VorbisRSBitrateQ.Text)
                             Form.VorbisQUpDown.Value = 0.5D
                             Assert.Equal(50, Form.VorbisQScroll.Value)
+
+                            ' The encoders read a decimal point whatever the user's culture writes.
+                            Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+                            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                            Try
+                                Form.NeroAACQUpDown.Value = 0.45D
+                                Form.LAMEMP3QUpDown.Value = 4.5D
+                                Form.VorbisQUpDown.Value = 2.5D
+                                Assert.Equal(" -q 0.45", Form.NeroAACRSBitrateQ.Text)
+                                Assert.Equal(" -V 4.50", Form.LAMEMP3RSBitrateQ.Text)
+                                Assert.Equal(" --quality 2.50", Form.VorbisRSBitrateQ.Text)
+                            Finally
+                                Threading.Thread.CurrentThread.CurrentCulture = Culture
+                            End Try
                         End Sub)
     End Sub
 
