@@ -59,7 +59,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub FolderBrowserBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseFolderBTN.Click
+    Private Sub BrowseFolderBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseFolderBTN.Click
         FolderBrowserDialog1.ShowDialog()
         ' An empty path leaves the current output folder unchanged.
         If FolderBrowserDialog1.SelectedPath <> "" Then

@@ -30,7 +30,7 @@ Partial Public Class MainForm
     ''フォルダを開くーーーーー
 
 
-    Private Sub FolderOpenBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderBTN.Click
+    Private Sub OpenFolderBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderBTN.Click
         ' The folder path is appended after "/n," so Explorer opens it in a new window.
         Shell("explorer.exe /n," & outputfolder.Text, AppWinStyle.NormalFocus)
     End Sub
@@ -144,12 +144,12 @@ Partial Public Class MainForm
         INFORECEIVETEXT.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 
-    Private Sub SVFolderOpenBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenSFolderBTN.Click
+    Private Sub OpenSFolderBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenSFolderBTN.Click
         Shell("explorer.exe /n," & outputfolder.Text, AppWinStyle.NormalFocus)
     End Sub
     ''エンコード開始--------------------------------------------------
 
-    Private Sub FirstEncStrBtn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstEncStrBtn.Click
+    Private Sub FirstEncStrBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstEncStrBtn.Click
         ''========未入力警告
         If outputfolder.Text = "" Then
             MsgBox(OutputFolderErrFS.Text, MsgBoxStyle.OkOnly)

@@ -272,7 +272,7 @@ Partial Public Class MainForm
     End Sub
 
     '=======================================NeroAAC质量值与数据同步=======================================
-    Private Sub NeroAACQUpDownQUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeroAACQUpDown.ValueChanged
+    Private Sub NeroAACQUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeroAACQUpDown.ValueChanged
         ' The scroll bar holds the quality value times 100 as an integer, so 0.45 in the up-down
         ' puts the scroll bar at 45.
         NeroAACQScroll.Value = Val(NeroAACQUpDown.Value) * Val(100)
