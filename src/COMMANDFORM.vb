@@ -255,26 +255,26 @@ Friend Class COMMANDFORM
 		uStartupInfo.hStdError = hWritePipe
 		uStartupInfo.hStdInput = hReadPipeData
 
-		Dim hProcess As Integer
-		' hProcess holds the creation flags for CreateProcess here, not a handle. An index outside
-		' 0 to 5, including -1 for no selection, leaves it 0, so no priority class is requested.
+		Dim CreationFlags As Integer
+		' An index outside 0 to 5, including -1 for no selection, leaves the creation flags 0, so
+		' no priority class is requested.
 		Select Case MainForm.CPUPriorityList.SelectedIndex
 			Case 0
-				hProcess = CommandObservMOD.PriorityClass.IDLE_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.IDLE_PRIORITY_CLASS
 			Case 1
-				hProcess = CommandObservMOD.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS
 			Case 2
-				hProcess = CommandObservMOD.PriorityClass.NORMAL_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.NORMAL_PRIORITY_CLASS
 			Case 3
-				hProcess = CommandObservMOD.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS
 			Case 4
-				hProcess = CommandObservMOD.PriorityClass.HIGH_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.HIGH_PRIORITY_CLASS
 			Case 5
-				hProcess = CommandObservMOD.PriorityClass.REALTIME_PRIORITY_CLASS
+				CreationFlags = CommandObservMOD.PriorityClass.REALTIME_PRIORITY_CLASS
 		End Select
 		' bInheritHandles = 1 is required for the child to receive the inheritable pipe ends. With
 		' lpApplicationName null, the executable is the first token of mCommand.
-		ReturnValue = CreateProcess(vbNullString, mCommand, 0, 0, 1, hProcess, 0, vbNullString, uStartupInfo, ProcessInfo)
+		ReturnValue = CreateProcess(vbNullString, mCommand, 0, 0, 1, CreationFlags, 0, vbNullString, uStartupInfo, ProcessInfo)
 
 		' The process handle travels to INFORECEIVE only through this text, which it converts back
 		' with CInt, so this text must not be edited while polling runs.

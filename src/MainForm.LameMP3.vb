@@ -294,7 +294,7 @@ Partial Public Class MainForm
 
     Private Sub LAMEMP3EncodingStartBTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LAMEMP3EncodingStartBTN.Click
         Dim COMMAND As String
-        Dim numcommand As Object
+        Dim Counter As Object
         Dim COMMAND1 As String
         ' A failed step ends the chain at EncError, which names the file and the error and goes
         ' on to the temp cleanup at the end. EncStopValue decides whether later steps run.
@@ -363,15 +363,15 @@ Partial Public Class MainForm
                         ' Picks the first free name: if "song.mp3" exists, it tries "song
                         ' (2).mp3", then "song (3).mp3", and so on.
                         If Dir(outputfolder.Text & "\" & OutPutFileName.Text & ".mp3") <> "" Then
-                            numcommand = 2
-                            While Dir(outputfolder.Text & "\" & OutPutFileName.Text & " (" & numcommand & ")" & ".mp3") <> ""
-                                numcommand = numcommand + 1
+                            Counter = 2
+                            While Dir(outputfolder.Text & "\" & OutPutFileName.Text & " (" & Counter & ")" & ".mp3") <> ""
+                                Counter = Counter + 1
                                 ' Keeps the form responsive while existing names are probed.
                                 Application.DoEvents()
                             End While
                             ' Rename moves the finished temp MP3 to its final place, so no MP3
                             ' stays under the temp name after a successful run.
-                            Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp3", outputfolder.Text & "\" & OutPutFileName.Text & " (" & numcommand & ")" & ".mp3")
+                            Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp3", outputfolder.Text & "\" & OutPutFileName.Text & " (" & Counter & ")" & ".mp3")
                         Else
                             Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp3", outputfolder.Text & "\" & OutPutFileName.Text & ".mp3")
                         End If

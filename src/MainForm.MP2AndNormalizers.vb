@@ -37,7 +37,7 @@ Partial Public Class MainForm
         On Error GoTo EncError
         Dim NormalizeCommand As String
         Dim FfmpegFinalCommand As String
-        Dim IOFN As Object
+        Dim Counter As Object
         cm = New COMMANDFORM
 
         INFORECEIVETEXT.Text = ""
@@ -47,14 +47,13 @@ Partial Public Class MainForm
         '文字コード変換
         Dim oldStr As String = inputfile.Text
         ' 変換元文字コード
-        Dim sjisEnc As [Encoding] = [Encoding].Default
+        Dim ansiEnc As [Encoding] = [Encoding].Default
         ' The name is round-tripped through the ANSI code page. Characters with no mapping come
         ' back as "?", and "?" cannot occur in a Windows path, so a "?" here means the converter
         ' may not be able to open the original name.
-        Dim sjisBytes As Byte() = sjisEnc.GetBytes(oldStr)
-        Dim resultStr As String = sjisEnc.GetString(sjisBytes)
+        Dim ansiBytes As Byte() = ansiEnc.GetBytes(oldStr)
+        Dim resultStr As String = ansiEnc.GetString(ansiBytes)
         If InStr(resultStr, "?") Then
-            Dim KokoKaraSita As String
             INFORECEIVETEXT.AppendText("Unicode filename detected.")
             INFORECEIVETEXT.AppendText(Chr(13) & Chr(10))
             INFORECEIVETEXT.AppendText("-> Copying file to " & Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio")
@@ -76,8 +75,7 @@ Partial Public Class MainForm
             CopyingNOW = False
             ' A failed copy that no stop asked for leaves nothing to encode.
             If Copied = 0 And EncStopValue <> 1 Then Err.Raise(75)
-            KokoKaraSita = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio"
-            finalinputfile = KokoKaraSita
+            finalinputfile = Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio"
         Else
             finalinputfile = inputfile.Text
         End If
@@ -106,14 +104,14 @@ Partial Public Class MainForm
                         ' the loop tries "name (2).mp2", "name (3).mp2" and so on, and takes the
                         ' first free one.
                         If Dir(Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & ".mp2") <> "" Then
-                            IOFN = 2
-                            Do While Dir(Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & " (" & IOFN & ")" & ".mp2") <> ""
-                                IOFN = IOFN + 1
+                            Counter = 2
+                            Do While Dir(Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & " (" & Counter & ")" & ".mp2") <> ""
+                                Counter = Counter + 1
                                 Application.DoEvents()
                             Loop
                             ' Rename moves the temp MP2 into the output folder. That is why the
                             ' cleanup below never deletes a .mp2.
-                            Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp2", Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & " (" & IOFN & ")" & ".mp2")
+                            Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp2", Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & " (" & Counter & ")" & ".mp2")
                         Else
                             Rename(Environ("temp") & "\DalreTix\KAE_Audio_Temp.mp2", Me.outputfolder.Text & "\" & Me.OutPutFileName.Text & ".mp2")
                         End If
