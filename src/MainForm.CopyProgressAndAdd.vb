@@ -75,7 +75,7 @@ Partial Public Class MainForm
     Private Sub NeroAACQScroll_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles NeroAACQScroll.Scroll
         ' The scroll bar works in hundredths of the quality value. For example, a scroll value of
         ' 45 sets 0.45.
-        NeroAACQUpDown.Value = Val(NeroAACQScroll.Value) / Val(100)
+        NeroAACQUpDown.Value = NeroAACQScroll.Value / 100
         ' Indexes 0 and 1 are bitrate modes and enable only the bitrate controls. Index 2 is the
         ' quality mode and enables only the quality controls.
         If NeroAACBitrateMode.SelectedIndex = 0 Then

@@ -151,7 +151,7 @@ Partial Public Class MainForm
         ' times 100, because assigning a Value outside the up-down's Minimum..Maximum throws. When
         ' the value changes this also raises ValueChanged, which rebuilds the same option text, so
         ' the block below repeats that work with the same result.
-        VorbisQUpDown.Value = Val(VorbisQScroll.Value) / Val(100)
+        VorbisQUpDown.Value = VorbisQScroll.Value / 100
         If VorbisBitrateMode.SelectedIndex = 0 Then
             VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
@@ -205,7 +205,7 @@ Partial Public Class MainForm
         ' the scroll bar's range, the error is skipped and the option text below is still rebuilt.
         ' Setting Value from code raises no Scroll event, so this does not loop back into
         ' VorbisQScroll_Scroll.
-        VorbisQScroll.Value = Val(VorbisQUpDown.Value) * Val(100)
+        VorbisQScroll.Value = VorbisQUpDown.Value * 100
         If VorbisBitrateMode.SelectedIndex = 0 Then
             VorbisRSBitrateQ.Text = " --quality " & VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False

@@ -178,7 +178,7 @@ Partial Public Class MainForm
         ' The quality scroll bar counts hundredths: scroll value 500 gives quality 5.00. Setting
         ' the up-down fires its ValueChanged, which writes the scroll bar back. Setting Value in
         ' code does not raise Scroll, so the two handlers do not loop.
-        LAMEMP3QUpDown.Value = Val(LAMEMP3QScroll.Value) / Val(100)
+        LAMEMP3QUpDown.Value = LAMEMP3QScroll.Value / 100
         ' Every handler reapplies the same mode branch, so the option text and the enabled
         ' controls stay in step whichever control changed.
         If LAMEMP3BitrateMode.SelectedIndex = 0 Then
@@ -215,7 +215,7 @@ Partial Public Class MainForm
         On Error Resume Next
         ' Inverse of the scroll mapping: 5.00 gives 500. Under On Error Resume Next, a value
         ' outside the scroll bar's range leaves it unchanged instead of raising.
-        LAMEMP3QScroll.Value = Val(LAMEMP3QUpDown.Value) * Val(100)
+        LAMEMP3QScroll.Value = LAMEMP3QUpDown.Value * 100
         If LAMEMP3BitrateMode.SelectedIndex = 0 Then
             Me.LAMEMP3RSBitrateQ.Text = " --abr " & LAMEMP3BitrateBox.Text
             Me.BitrateLabel2.Enabled = True

@@ -275,7 +275,7 @@ Partial Public Class MainForm
     Private Sub NeroAACQUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NeroAACQUpDown.ValueChanged
         ' The scroll bar holds the quality value times 100 as an integer, so 0.45 in the up-down
         ' puts the scroll bar at 45.
-        NeroAACQScroll.Value = Val(NeroAACQUpDown.Value) * Val(100)
+        NeroAACQScroll.Value = NeroAACQUpDown.Value * 100
         ' This builds the rate option for the AAC encoder and enables only the controls the chosen
         ' mode uses. Index 0 is -br, 1 is -cbr and 2 is -q. Each option starts with a space so it
         ' can be appended straight onto the command line.

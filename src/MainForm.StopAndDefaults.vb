@@ -26,132 +26,126 @@ Partial Public Class MainForm
         EncStopValue = 1
         ' Each path box's text is used below as the window title to search for, with no class name
         ' given.
-        Dim ffmpeg_Ch As Object = ffmpegTextBox.Text
-        Dim lame_Ch As Object = lameTextBox.Text
-        Dim neroaacenc_Ch As Object = neroaacencTextBox.Text
-        Dim normalize_Ch As Object
-        Dim oggenc2_Ch As Object = oggenc2TextBox.Text
-        normalize_Ch = normalizeTextBox.Text
 
         'DISCOVER
-        Dim HWnd As Long
+        Dim HWnd As Integer
 
 
         'STOP ENCODING
         If CodecTabControl.SelectedTab.Text = "LAME MP3" Then
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(ffmpeg_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, ffmpegTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
             ' This is the rest of a fixed four-message sequence. Every tool window gets the same
             ' messages in the same order, so keep all copies identical when changing one.
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(normalize_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, normalizeTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(lame_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, lameTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'STOP ENCODING
         ElseIf CodecTabControl.SelectedTab.Text = "Nero AAC" Then
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(ffmpeg_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, ffmpegTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(normalize_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, normalizeTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(neroaacenc_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, neroaacencTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'STOP ENCODING
         ElseIf CodecTabControl.SelectedTab.Text = "Vorbis" Then
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(ffmpeg_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, ffmpegTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(normalize_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, normalizeTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(oggenc2_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, oggenc2TextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'STOP ENCODING
         ElseIf CodecTabControl.SelectedTab.Text = "FFmpeg AC-3" Then
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(ffmpeg_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, ffmpegTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(normalize_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, normalizeTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'STOP ENCODING
         ElseIf CodecTabControl.SelectedTab.Text = "FFmpeg MP2" Then
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(ffmpeg_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, ffmpegTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
 
             'DISCOVER
-            HWnd = CommandObservMOD.FindWindow(vbNullString, CType(normalize_Ch, String))
+            HWnd = CommandObservMOD.FindWindow(vbNullString, normalizeTextBox.Text)
             'SEND
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 16, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 2, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 18, 0, 0&)
-            CommandObservMOD.SendMessage(CType(HWnd, Integer), 130, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 16, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 2, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 18, 0, 0&)
+            CommandObservMOD.SendMessage(HWnd, 130, 0, 0&)
         End If
     End Sub
 

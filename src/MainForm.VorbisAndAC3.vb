@@ -170,7 +170,7 @@ Partial Public Class MainForm
             Dim lpProgressRoutine As New CopyProgressRoutine(AddressOf CopyProgress)
             ' CopyCancel is converted once, at the time of the call: False gives 0, True gives -1.
             ' Changing CopyCancel after this line does not change the value already passed.
-            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, 0, CopyCancel, 0)
             'Change File GroupBox Invisible
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
@@ -327,7 +327,7 @@ EncError:
             ResumeSuspendPN.Visible = False
             'Copy to unicode incompatible file.
             Dim lpProgressRoutine As New CopyProgressRoutine(AddressOf CopyProgress)
-            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, CByte(0), CInt(CopyCancel), 0)
+            Dim Copied As Integer = CopyFileEx(inputfile.Text, Environ("temp") & "\DalreTix\KAE_Audio_Temp.audio", lpProgressRoutine, 0, CopyCancel, 0)
             'Change File GroupBox Invisible
             FileGB.Visible = False
             ResumeSuspendPN.Visible = True
