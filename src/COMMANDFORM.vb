@@ -248,7 +248,7 @@ Friend Class COMMANDFORM
 		uStartupInfo.cb = Len(uStartupInfo)
 
 		'Added in to Set other properties for the Console
-		uStartupInfo.dwFlags = &H101
+		uStartupInfo.dwFlags = STARTF_USESTDHANDLES Or STARTF_USESHOWWINDOW
 		uStartupInfo.wShowWindow = SW_HIDE 'As part of adding in to hide DOS Screen set the STARTF_USESHOWWINDOW flag in the dwflags member of STARTUPINFO 
 		'structure and specify SW_HIDE in the wShowWindow member.
 		uStartupInfo.hStdOutput = hWritePipe

@@ -18,11 +18,11 @@ Partial Public Class MainForm
         ' DoEvents lets the form repaint and handle a click that sets CopyCancel while the copy
         ' runs.
         Application.DoEvents()
-        ' Returning 1 asks the copy to stop once CopyCancel is set. Returning 0 lets it go on.
+        ' Once CopyCancel is set the copy is asked to stop. Otherwise it goes on.
         If CopyCancel = True Then
-            Return 1
+            Return PROGRESS_CANCEL
         Else
-            Return 0
+            Return PROGRESS_CONTINUE
         End If
     End Function
 

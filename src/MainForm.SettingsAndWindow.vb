@@ -234,7 +234,7 @@ Partial Public Class MainForm
         ' A saved state of 1 (Minimized) is reopened as Normal so the window does not start hidden
         ' in the taskbar. Maximized is restored as it was saved.
         If My.Settings.MainWindowState <> "" Then
-            If My.Settings.MainWindowState = 1 Then
+            If My.Settings.MainWindowState = System.Windows.Forms.FormWindowState.Minimized Then
                 Me.WindowState = System.Windows.Forms.FormWindowState.Normal
             Else
                 Me.WindowState = My.Settings.MainWindowState
