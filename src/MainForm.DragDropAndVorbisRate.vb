@@ -96,8 +96,8 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub VorbisBitrateMode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorbisBitrateMode.SelectedIndexChanged
         If VorbisBitrateMode.SelectedIndex = 0 Then
-            ' "0.00" always gives two decimals, so 4.5 becomes "4.50". Format follows the current
-            ' culture, so the decimal separator is the one set in the Windows regional settings.
+            ' "0.00" always gives two decimals, so 4.5 becomes "4.50", with a point whatever the
+            ' regional settings.
             VorbisRSBitrateQ.Text = " --quality " + VorbisQUpDown.Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             BitrateLabel3.Enabled = False
             VorbisBitrateBox.Enabled = False

@@ -2,7 +2,6 @@ Imports System.Runtime.InteropServices
 Imports System.Text
 Imports System.IO
 Imports System.Management
-Imports Microsoft.VisualBasic.Compatibility
 Imports Microsoft.Win32
 Imports System.Xml
 Imports System.Security.Permissions
